@@ -314,7 +314,6 @@ Public Class frmMain
         With dtgSubjects
             .DataSource = dsLS.Tables("Subjects")
             .Columns(0).HeaderText = "קוד"
-            .Columns(0).Width = 0
             .Columns(0).Visible = False
             .Columns(1).HeaderText = "נושא"
             .Columns(1).ReadOnly = False
@@ -818,7 +817,7 @@ Public Class frmMain
     End Sub
 
     Private Sub btnSoftwareActivate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSoftwareActivate.Click
-        frmHafaala.ShowDialog()
+        frmAmi.ShowDialog()
     End Sub
 
     Private Sub btnSoftwareActivate_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSoftwareActivate.MouseLeave
