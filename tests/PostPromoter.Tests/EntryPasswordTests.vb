@@ -1,0 +1,22 @@
+Public Class EntryPasswordTests
+    <Fact>
+    Sub RefusesAnEmptyAndAWrongPasswordAndOpensTheMainWindowWithTheRightOne()
+        NewDataFile()
+        Dim knisa = PostPromoter.My.MyProject.Forms.frmSismatKnisa
+        knisa.Show()
+        Dim seen = Answering(Sub()
+                                 knisa.btnKnisa.PerformClick()
+                                 knisa.txtSisma.Text = "4321"
+                                 knisa.btnKnisa.PerformClick()
+                             End Sub)
+        Assert.Equal({"שגיאה: לא הוקלדה סיסמא", "שגיאה: הסיסמא שהוקלדה שגויה. נא נסה שוב"}, seen)
+        Assert.False(Application.OpenForms.OfType(Of PostPromoter.frmMain).Any(Function(f) f.Visible))
+
+        knisa.txtSisma.Text = "1234"
+        knisa.btnKnisa.PerformClick()
+        Dim main = PostPromoter.My.MyProject.Forms.frmMain
+        Assert.True(main.Visible)
+        Assert.False(knisa.Visible)
+        main.Hide()
+    End Sub
+End Class

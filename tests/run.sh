@@ -1,0 +1,8 @@
+#!/bin/sh
+# Builds the program and its tests, then runs every test under Xvfb (the README's test command).
+set -e
+cd "$(dirname "$0")/PostPromoter.Tests"
+dotnet build -nologo -v q
+cd bin/Debug
+runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+LANG=he_IL.UTF-8 MONO_IOMAP=all xvfb-run -a mono "$runner" PostPromoter.Tests.exe -parallel none
