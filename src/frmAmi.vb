@@ -115,7 +115,8 @@ Public Class frmAmi
             con.Close()
             MsgBox("ברוכים הבאים" & vbCrLf & "תוכנה זו הינה כרגע פעילה בגירסה מלאה" & vbCrLf & vbCrLf & "העתקה, שיכפול, העברה או כל שימוש לא חוקי" & vbCrLf & "ללא רשות חברת דוגמה" & vbCrLf & "הינה עבירה על החוק" & vbCrLf & vbCrLf & "בהצלחה", MsgBoxStyle.Information Or MsgBoxStyle.MsgBoxRight, "הפעלת גירסה מלאה")
             MsgBox("לחץ אישור והפעל את התוכנה מחדש", MsgBoxStyle.Information Or MsgBoxStyle.MsgBoxRight, "הפעלה מחדש")
-            frmMain.Close()
+            Me.Close()
+            frmMain.BeginInvoke(New MethodInvoker(AddressOf frmMain.Close))
         Else
             txtPass.Text = ""
             MsgBox("הקוד שהוקלד שגוי" & vbCrLf & "נסה שוב", MsgBoxStyle.Critical Or MsgBoxStyle.MsgBoxRight, "שגיאה")

@@ -296,6 +296,7 @@ Public Class frmMain
     End Sub
 
     Private Sub LoadSubjects()
+        dtgSubjects.DataSource = Nothing
         dsLS.Clear()
         If String.IsNullOrEmpty(txtSearch.Text) Then
             sqlLS = "SELECT " & "MessageId" & "," & "Subject" & "," & "MessageBody" & "," & "Kishur" & "," & "KishurPic" & "," & "KishurSeret" & "," & "MilotMafteach" & " " & "FROM " & "tblMessage"
