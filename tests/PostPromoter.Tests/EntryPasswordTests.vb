@@ -10,13 +10,11 @@ Public Class EntryPasswordTests
                                  knisa.btnKnisa.PerformClick()
                              End Sub)
         Assert.Equal({"שגיאה: לא הוקלדה סיסמא", "שגיאה: הסיסמא שהוקלדה שגויה. נא נסה שוב"}, seen)
-        Assert.False(Application.OpenForms.OfType(Of PostPromoter.frmMain).Any(Function(f) f.Visible))
+        Assert.False(PostPromoter.My.MyProject.Forms.frmMain.Visible)
 
         knisa.txtSisma.Text = "1234"
         knisa.btnKnisa.PerformClick()
-        Dim main = PostPromoter.My.MyProject.Forms.frmMain
-        Assert.True(main.Visible)
+        Assert.True(PostPromoter.My.MyProject.Forms.frmMain.Visible)
         Assert.False(knisa.Visible)
-        main.Hide()
     End Sub
 End Class

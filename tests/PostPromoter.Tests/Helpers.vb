@@ -2,12 +2,18 @@ Imports System.IO
 Imports System.Reflection
 Imports Mono.Data.Sqlite
 
-' What the tests share: a new data file beside the program, a look into it, and a user who reads and answers message boxes.
+' What the tests share: a new data file beside the program, a look into it, and a user who opens the
+' main window and reads and answers message boxes and dialogs.
 Module Helpers
     Public ReadOnly Dir As String = AppDomain.CurrentDomain.BaseDirectory
     Public ReadOnly DataFile As String = Path.Combine(Dir, "PostSaverDb.mdb")
+    ' Set in a child process, which prints each message box as it comes, since its job ends the process.
+    Public Echo As Boolean
 
+    ' A new data file, and no main window left open on the old one: it is let go without closing it,
+    ' since closing it ends the process.
     Sub NewDataFile()
+        PostPromoter.My.MyProject.Forms.frmMain = Nothing
         File.Delete(DataFile)
         Exec(File.ReadAllText(Path.Combine(Dir, "PostSaverDb.sql")))
     End Sub
@@ -29,18 +35,49 @@ Module Helpers
         End Using
     End Function
 
-    ' Runs action; each message box that it opens is read as "title: text" and answered with answer.
-    Function Answering(action As Action, Optional answer As DialogResult = DialogResult.OK) As List(Of String)
+    Sub AddMessage(subject As String, body As String, Optional kishur As String = "", Optional milotMafteach As String = "")
+        Exec("INSERT INTO tblMessage (Subject, MessageBody, Kishur, KishurPic, KishurSeret, MilotMafteach) VALUES (?, ?, ?, '', '', ?)", subject, body, kishur, milotMafteach)
+    End Sub
+
+    ' Opens the main window as a user does: the entry form, the password, Enter.
+    Function OpenMain() As PostPromoter.frmMain
+        Dim knisa As New PostPromoter.frmSismatKnisa
+        knisa.Show()
+        knisa.txtSisma.Text = "1234"
+        knisa.btnKnisa.PerformClick()
+        knisa.Dispose()
+        Return PostPromoter.My.MyProject.Forms.frmMain
+    End Function
+
+    ' Runs action; each message box that it opens is read as "title: text" and answered with answer,
+    ' and each other dialog that it opens is handed to dialog, once, from the dialog's own message loop,
+    ' and closed if dialog leaves it open.
+    Function Answering(action As Action, Optional answer As DialogResult = DialogResult.OK, Optional dialog As Action(Of Form) = Nothing) As List(Of String)
         Dim seen As New List(Of String)
         Dim answered As New HashSet(Of Form)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
-                               For Each f In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible AndAlso answered.Add(f) Then
-                                       seen.Add(f.Text & ": " & CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
-                                       f.DialogResult = answer
-                                   End If
-                               Next
+                               Try
+                                   For Each f In Application.OpenForms.Cast(Of Form).ToList()
+                                       If Not f.Visible OrElse Not f.Modal OrElse Not answered.Add(f) Then Continue For
+                                       If f.GetType().Name = "MessageBoxForm" Then
+                                           seen.Add(f.Text & ": " & CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                                           If Echo Then Console.WriteLine("MSG " & seen.Last())
+                                           f.DialogResult = answer
+                                       ElseIf dialog IsNot Nothing Then
+                                           f.BeginInvoke(Sub()
+                                                             Try
+                                                                 dialog(f)
+                                                             Catch ex As Exception
+                                                                 seen.Add(ex.ToString())
+                                                             End Try
+                                                             If f.Visible Then f.Close()
+                                                         End Sub)
+                                       End If
+                                   Next
+                               Catch ex As Exception
+                                   seen.Add(ex.ToString())
+                               End Try
                            End Sub
         t.Start()
         Try
