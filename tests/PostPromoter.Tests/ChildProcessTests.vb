@@ -6,6 +6,7 @@ Public Class ChildProcessTests
     Private Function RunChild(job As String, ByRef exitCode As Integer) As String
         Dim start As New ProcessStartInfo("mono", """" & Path.Combine(Dir, "PostPromoter.Tests.exe") & """ " & job) With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .StandardOutputEncoding = Text.Encoding.UTF8}
+        If Proxy IsNot Nothing Then start.EnvironmentVariables("http_proxy") = Proxy
         Using p = Process.Start(start)
             Dim output = p.StandardOutput.ReadToEndAsync()
             p.StandardError.ReadToEndAsync()
@@ -35,6 +36,18 @@ Public Class ChildProcessTests
         Dim output = RunChild("start", code)
         Assert.Contains("MSG יציאה: התוכנה מושבתת מסיבה לא ברורה", output)
         Assert.DoesNotContain("NOT ENDED", output)
+    End Sub
+
+    <Fact>
+    Sub AServedDisabledSerialWritesTheDisableRecordAndEndsTheStart()
+        Dim served = Serve()
+        NewDataFile()
+        Exec("UPDATE tblUser SET HdSn = ?", File.ReadAllLines(Path.Combine(served, "HashbetTochna.txt")).Last())
+        Dim code As Integer
+        Dim output = RunChild("start", code)
+        Assert.Contains("MSG יציאה: התוכנה מושבתת מסיבה לא ברורה", output)
+        Assert.DoesNotContain("NOT ENDED", output)
+        Assert.Equal("5252", Scalar("SELECT Sisma FROM tblPasswordAdmin WHERE PassRegId = 49"))
     End Sub
 
     <Fact>

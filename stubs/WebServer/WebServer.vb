@@ -1,0 +1,58 @@
+' Stand-in for the vendor's web server and the remote-help site, which can't be had here: a small
+' HTTP server on 127.0.0.1 that the program reaches through http_proxy. It serves the files of a
+' folder (www beside it, or the one named after the port), laid out by host name and path, and
+' answers 404 for the rest. Usage: WebServer.exe [port] [folder]
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+
+Module WebServer
+    Sub Main(args() As String)
+        Dim port = If(args.Length > 0, CInt(args(0)), 8080)
+        Dim root = If(args.Length > 1, args(1), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "www"))
+        Dim listener As New TcpListener(IPAddress.Loopback, port)
+        listener.Start()
+        Console.WriteLine("Serving " & root & " on 127.0.0.1:" & port)
+        Do
+            Dim client = listener.AcceptTcpClient()
+            Threading.ThreadPool.QueueUserWorkItem(Sub() Serve(client, root))
+        Loop
+    End Sub
+
+    ' The requests of one connection, kept open between them as HTTP/1.1 does: through a proxy a
+    ' request's target is the whole address, else the path with a Host header.
+    Private Sub Serve(client As TcpClient, root As String)
+        Using client
+            Dim stream = client.GetStream()
+            Dim reader As New StreamReader(stream)
+            Dim request = reader.ReadLine()
+            Do Until String.IsNullOrEmpty(request)
+                Dim target = request.Split(" "c)(1)
+                Dim host As String = ""
+                Dim header = reader.ReadLine()
+                Do Until String.IsNullOrEmpty(header)
+                    If header.StartsWith("Host:", StringComparison.OrdinalIgnoreCase) Then host = header.Substring(5).Trim()
+                    header = reader.ReadLine()
+                Loop
+                Dim url = If(target.StartsWith("http://"), New Uri(target), New Uri("http://" & host & target))
+                Dim file = Path.Combine(root, url.Host, Uri.UnescapeDataString(url.AbsolutePath).TrimStart("/"c))
+                Dim status = "200 OK"
+                Dim body As Byte()
+                If IO.File.Exists(file) Then
+                    body = IO.File.ReadAllBytes(file)
+                Else
+                    status = "404 Not Found"
+                    body = Text.Encoding.ASCII.GetBytes("Not found")
+                End If
+                Console.WriteLine(status & " " & url.ToString())
+                Dim head = Text.Encoding.ASCII.GetBytes("HTTP/1.1 " & status & vbCrLf & "Content-Length: " & body.Length & vbCrLf & vbCrLf)
+                stream.Write(head, 0, head.Length)
+                ' Mono's client does not give back a connection whose body came in one read with its
+                ' headers, and the program closes none of its responses: the body comes a moment later.
+                Threading.Thread.Sleep(20)
+                stream.Write(body, 0, body.Length)
+                request = reader.ReadLine()
+            Loop
+        End Using
+    End Sub
+End Module
