@@ -35,6 +35,19 @@ Module Helpers
         End Using
     End Function
 
+    ' Starts a stand-in from stubs/, copied beside the tests, and waits for the line that it prints once
+    ' it listens; it is stopped, and its folder deleted, when the tests end.
+    Function StartStandIn(exe As String, args As String, folder As String) As Process
+        Dim server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(Dir, exe) & """ " & args & " """ & folder & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        server.StandardOutput.ReadLine()
+        server.StandardOutput.ReadToEndAsync()
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                             server.Kill()
+                                                             Directory.Delete(folder, True)
+                                                         End Sub
+        Return server
+    End Function
+
     Sub AddMessage(subject As String, body As String, Optional kishur As String = "", Optional milotMafteach As String = "")
         Exec("INSERT INTO tblMessage (Subject, MessageBody, Kishur, KishurPic, KishurSeret, MilotMafteach) VALUES (?, ?, ?, '', '', ?)", subject, body, kishur, milotMafteach)
     End Sub

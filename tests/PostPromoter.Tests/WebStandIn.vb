@@ -6,24 +6,17 @@ Imports System.Net
 Module WebStandIn
     Public Proxy As String
     Private ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "postpromoter-www-" & Process.GetCurrentProcess().Id)
-    Private Server As Process
 
     ' Lays the stand-in's files anew, starts it if it is not running, and returns the folder of the
     ' program's files on the vendor's server.
     Function Serve() As String
         My.Computer.FileSystem.CopyDirectory(Path.Combine(Dir, "www"), Root, True)
-        If Server Is Nothing Then
+        If Proxy Is Nothing Then
             Dim free As New Sockets.TcpListener(IPAddress.Loopback, 0)
             free.Start()
             Dim port = CType(free.LocalEndpoint, IPEndPoint).Port
             free.Stop()
-            Server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(Dir, "WebServer.exe") & """ " & port & " """ & Root & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Server.StandardOutput.ReadLine()
-            Server.StandardOutput.ReadToEndAsync()
-            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
-                                                                 Server.Kill()
-                                                                 Directory.Delete(Root, True)
-                                                             End Sub
+            StartStandIn("WebServer.exe", CStr(port), Root)
             Proxy = "http://127.0.0.1:" & port & "/"
             WebRequest.DefaultWebProxy = New WebProxy(Proxy)
         End If
