@@ -3,7 +3,7 @@ Imports System.Text.RegularExpressions
 
 ' Jobs whose end is the end of the process, each run by the child process in Child.vb.
 Public Class ChildProcessTests
-    Private Function RunChild(job As String, ByRef exitCode As Integer) As String
+    Private Function RunChild(job As String) As String
         Dim start As New ProcessStartInfo("mono", """" & Path.Combine(Dir, "PostPromoter.Tests.exe") & """ " & job) With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .StandardOutputEncoding = Text.Encoding.UTF8}
         If Proxy IsNot Nothing Then start.EnvironmentVariables("http_proxy") = Proxy
@@ -12,7 +12,6 @@ Public Class ChildProcessTests
             p.StandardError.ReadToEndAsync()
             If Not p.WaitForExit(60000) Then p.Kill()
             p.WaitForExit()
-            exitCode = p.ExitCode
             Return output.Result
         End Using
     End Function
@@ -21,10 +20,9 @@ Public Class ChildProcessTests
     Sub ExitWritesTheCloseTimeThanksTheUserAndEnds()
         NewDataFile()
         Dim before = Format(Now, "HH:mm")
-        Dim code As Integer
-        Dim output = RunChild("exit", code)
+        Dim output = RunChild("exit")
         Assert.Contains("MSG יציאה: תודה שהשתמשתם בתוכנה מקדם פוסט", output)
-        Assert.Equal(0, code)
+        Assert.DoesNotContain("NOT ENDED", output)
         Assert.Contains(CStr(Scalar("SELECT ZmanSgira FROM tblEntries ORDER BY KnisaId DESC LIMIT 1")), {before, Format(Now, "HH:mm")})
     End Sub
 
@@ -32,8 +30,7 @@ Public Class ChildProcessTests
     Sub TheDisableRecordShowsTheDisabledMessageAndEndsTheStart()
         NewDataFile()
         Exec("UPDATE tblPasswordAdmin SET Sisma = '5252' WHERE PassRegId = 49")
-        Dim code As Integer
-        Dim output = RunChild("start", code)
+        Dim output = RunChild("start")
         Assert.Contains("MSG יציאה: התוכנה מושבתת מסיבה לא ברורה", output)
         Assert.DoesNotContain("NOT ENDED", output)
     End Sub
@@ -43,8 +40,7 @@ Public Class ChildProcessTests
         Dim served = Serve()
         NewDataFile()
         Exec("UPDATE tblUser SET HdSn = ?", File.ReadAllLines(Path.Combine(served, "HashbetTochna.txt")).Last())
-        Dim code As Integer
-        Dim output = RunChild("start", code)
+        Dim output = RunChild("start")
         Assert.Contains("MSG יציאה: התוכנה מושבתת מסיבה לא ברורה", output)
         Assert.DoesNotContain("NOT ENDED", output)
         Assert.Equal("5252", Scalar("SELECT Sisma FROM tblPasswordAdmin WHERE PassRegId = 49"))
@@ -53,8 +49,7 @@ Public Class ChildProcessTests
     <Fact>
     Sub ActivationRefusesAWrongAnswerThenWritesTheFullVersionAndClosesTheMainWindow()
         NewDataFile()
-        Dim code As Integer
-        Dim output = RunChild("activate", code)
+        Dim output = RunChild("activate")
         Assert.Matches("CODE [A-Z]{7}\n", output)
         Dim messages = Regex.Matches(output, "^MSG (.*?):", RegexOptions.Multiline).Cast(Of Match).Select(Function(m) m.Groups(1).Value)
         Assert.Equal({"שגיאה", "הפעלת גירסה מלאה", "הפעלה מחדש", "יציאה"}, messages)

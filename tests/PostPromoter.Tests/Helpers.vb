@@ -64,7 +64,8 @@ Module Helpers
 
     ' Runs action; each message box that it opens is read as "title: text" and answered with answer,
     ' and each other dialog that it opens is handed to dialog, once, from the dialog's own message loop,
-    ' and closed if dialog leaves it open.
+    ' and closed if dialog leaves it open. The dialogs are disposed at the end, while the forms that own
+    ' them are alive: Mono fails when it finalizes a dialog after its owner.
     Function Answering(action As Action, Optional answer As DialogResult = DialogResult.OK, Optional dialog As Action(Of Form) = Nothing) As List(Of String)
         Dim seen As New List(Of String)
         Dim answered As New HashSet(Of Form)
@@ -97,6 +98,9 @@ Module Helpers
             action()
         Finally
             t.Dispose()
+            For Each f In answered
+                f.Dispose()
+            Next
         End Try
         Return seen
     End Function
