@@ -257,6 +257,8 @@ Public Class frmMain
             Dim wc As New System.Net.WebClient
             Dim sr As New IO.StreamReader(wc.OpenRead(uri))
             txtMessages.Text = sr.ReadToEnd
+            sr.Close()
+            wc.Dispose()
         Catch ex As Exception
             txtMessages.Text = "עבודה נעימה"
         End Try
@@ -837,6 +839,8 @@ Public Class frmMain
             varResponseShedrogExist = varRequestShedrogExist.GetResponse()
             rdrShedrogExist = New System.IO.StreamReader(varResponseShedrogExist.GetResponseStream())
             ckedNewExist = rdrShedrogExist.ReadToEnd()
+            rdrShedrogExist.Close()
+            varResponseShedrogExist.Close()
         Catch ex As Exception
             ckedNewExist = ""
         End Try

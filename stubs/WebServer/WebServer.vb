@@ -47,9 +47,6 @@ Module WebServer
                 Console.WriteLine(status & " " & url.ToString())
                 Dim head = Text.Encoding.ASCII.GetBytes("HTTP/1.1 " & status & vbCrLf & "Content-Length: " & body.Length & vbCrLf & vbCrLf)
                 stream.Write(head, 0, head.Length)
-                ' Mono's client does not give back a connection whose body came in one read with its
-                ' headers, and the program closes none of its responses: the body comes a moment later.
-                Threading.Thread.Sleep(20)
                 stream.Write(body, 0, body.Length)
                 request = reader.ReadLine()
             Loop
