@@ -5,7 +5,7 @@
 set -e
 cd "$(dirname "$0")"
 for project in src stubs/WebServer stubs/SmtpServer; do dotnet build -nologo -v q "$project"; done
-stubs/SmtpServer/setup.sh
+stubs/setup.sh
 port=${WEB_PORT:-18080}
 mono stubs/WebServer/bin/Debug/WebServer.exe "$port" stubs/WebServer/www > stubs/WebServer/bin/web.log 2>&1 &
 web=$!

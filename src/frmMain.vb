@@ -699,7 +699,7 @@ Public Class frmMain
                 Case 6
                     Try
                         Me.Cursor = Cursors.WaitCursor
-                        Dim Source As String = "http://www.remotehelp.example/showmypc.exe"
+                        Dim Source As String = "https://www.remotehelp.example/showmypc.exe"
                         Dim Dest As String = App_Path() + "\" + "Showmypc.exe"
                         My.Computer.Network.DownloadFile(Source, Dest, "", "", False, 500000, True)
                         Me.Cursor = Cursors.Default
@@ -924,7 +924,7 @@ Public Class frmMain
                     Select Case answer
                         Case 6
                             Me.Cursor = Cursors.WaitCursor
-                            Dim Source As String = "http://postsoft.example/progrun/postpromoter/hebrew/download/PostPromoterUpdate.exe"
+                            Dim Source As String = "https://postsoft.example/progrun/postpromoter/hebrew/download/PostPromoterUpdate.exe"
                             Dim Dest As String = App_Path() + "\" + "PostPromoterUpdate.exe"
                             My.Computer.Network.DownloadFile(Source, Dest, "", "", False, 500000, True)
                             Me.Cursor = Cursors.Default

@@ -1,7 +1,7 @@
 #!/bin/sh
 # Builds the program and its tests, then runs every test under Xvfb (the README's test command).
 set -e
-"$(dirname "$0")/../stubs/SmtpServer/setup.sh"
+"$(dirname "$0")/../stubs/setup.sh"
 cd "$(dirname "$0")/PostPromoter.Tests"
 dotnet build -nologo -v q
 cd bin/Debug

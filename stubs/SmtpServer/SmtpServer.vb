@@ -1,7 +1,7 @@
 ' Stand-in for Gmail's SMTP server (smtp.gmail.com, port 587), which can't be had here: it listens on
 ' 127.0.0.1, offers STARTTLS and AUTH, takes TLS with a certificate for smtp.gmail.com, accepts any
 ' login, takes MAIL FROM, each RCPT TO and DATA, and writes each message that it receives as a .eml
-' file into a folder. setup.sh beside it makes the certificate, has Mono trust it and points
+' file into a folder. stubs/setup.sh makes the certificate, has Mono trust it and points
 ' smtp.gmail.com at this machine. Usage: SmtpServer.exe [port] [mail folder] [certificate .pfx]
 Imports System.IO
 Imports System.Net
@@ -13,7 +13,7 @@ Module SmtpServer
     Sub Main(args() As String)
         Dim port = If(args.Length > 0, CInt(args(0)), 587)
         Dim folder = If(args.Length > 1, args(1), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "mail"))
-        Dim pfx = If(args.Length > 2, args(2), Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), ".postpromoter", "smtp.gmail.com.pfx"))
+        Dim pfx = If(args.Length > 2, args(2), Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), ".postpromoter", "standin.pfx"))
         Dim certificate As New X509Certificate2(pfx, "")
         Directory.CreateDirectory(folder)
         Dim listener As New TcpListener(IPAddress.Loopback, port)

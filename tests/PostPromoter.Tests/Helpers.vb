@@ -35,12 +35,22 @@ Module Helpers
         End Using
     End Function
 
+    ' What the stand-ins print after they start, a line each: the web stand-in's "200 OK " and address
+    ' for each file that it serves.
+    Public ReadOnly Printed As New Concurrent.ConcurrentQueue(Of String)
+
     ' Starts a stand-in from stubs/, copied beside the tests, and waits for the line that it prints once
     ' it listens; it is stopped, and its folder deleted, when the tests end.
     Function StartStandIn(exe As String, args As String, folder As String) As Process
         Dim server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(Dir, exe) & """ " & args & " """ & folder & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         server.StandardOutput.ReadLine()
-        server.StandardOutput.ReadToEndAsync()
+        Threading.Tasks.Task.Run(Sub()
+                                     Dim line = server.StandardOutput.ReadLine()
+                                     Do Until line Is Nothing
+                                         Printed.Enqueue(line)
+                                         line = server.StandardOutput.ReadLine()
+                                     Loop
+                                 End Sub)
         AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
                                                              server.Kill()
                                                              Directory.Delete(folder, True)

@@ -26,6 +26,17 @@ Public Class WebTests
         Assert.False(main.lblNoNeedUpdate.Visible)
         Assert.Equal("9.9.9.9", main.lblSoftwareVersionLast.Text)
         Assert.StartsWith("מנוי תוכנה, שלום", main.txtMessages.Text)
+
+        ' The upgrade, answered yes while the updater is missing, downloads it over https.
+        Dim downloaded = Path.Combine(Dir, "PostPromoterUpdate.exe")
+        File.Delete(downloaded)
+        Dim seen = Answering(Sub() main.btnShadregNow.PerformClick(), DialogResult.Yes)
+        Assert.Equal(3, seen.Count)
+        Assert.StartsWith("קובץ לא קיים: הקובץ לביצע השדרוג", seen(1))
+        Assert.StartsWith("הורדה החלה: ההורדה מתבצעת כעת", seen(2))
+        Assert.True(File.Exists(downloaded))
+        File.Delete(downloaded)
+        Assert.Contains("200 OK https://postsoft.example/progrun/postpromoter/hebrew/download/PostPromoterUpdate.exe", Printed)
     End Sub
 
     <Fact>
@@ -41,5 +52,6 @@ Public Class WebTests
         Assert.StartsWith("הורדה החלה: ההורדה מתבצעת כעת", seen(1))
         Assert.True(File.Exists(downloaded))
         File.Delete(downloaded)
+        Assert.Contains("200 OK https://www.remotehelp.example/showmypc.exe", Printed)
     End Sub
 End Class
