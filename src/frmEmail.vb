@@ -77,9 +77,11 @@ Public Class frmEmail
             Cursor.Current = Cursors.Default 'מחזיר מצב רגיל
             MsgBox(ex.ToString)
         End Try
+        Message.Dispose()
+        SmtpMail.Dispose()
     End Sub
     Private Sub ShmorSisma()
-        Dim FilePathnAme As String = Variables.App_Path & "LogIn.txt"
+        Dim FilePathnAme As String = Path.Combine(Variables.App_Path, "LogIn.txt")
         If File.Exists(FilePathnAme) = False Then
             Dim FS As FileStream = File.Create(FilePathnAme)
             FS.Dispose()
@@ -88,7 +90,7 @@ Public Class frmEmail
         Dim SWriter As New StreamWriter(FilePathnAme)
         Try
             SWriter.WriteLine(txtSenderEmail.Text)
-            SWriter.WriteLine(txtSismaEmail.Text)
+            SWriter.WriteLine(Convert.ToBase64String(Security.Cryptography.ProtectedData.Protect(Encoding.UTF8.GetBytes(txtSismaEmail.Text), Nothing, Security.Cryptography.DataProtectionScope.CurrentUser)))
         Catch ex As Exception
 
         End Try
@@ -116,7 +118,7 @@ Public Class frmEmail
 #Region " Functions "
 
     Private Sub BdokEimSismaShmura()
-        Dim FilePathnAme As String = Variables.App_Path & "LogIn.txt"
+        Dim FilePathnAme As String = Path.Combine(Variables.App_Path, "LogIn.txt")
         If File.Exists(FilePathnAme) = False Then
             Dim FS As FileStream = File.Create(FilePathnAme)
             FS.Dispose()
@@ -125,7 +127,12 @@ Public Class frmEmail
         Dim SReader As New StreamReader(FilePathnAme)
         Try
             txtSenderEmail.Text = SReader.ReadLine
-            txtSismaEmail.Text = SReader.ReadLine
+            Dim SismaShmura As String = SReader.ReadLine
+            Try
+                txtSismaEmail.Text = Encoding.UTF8.GetString(Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(SismaShmura), Nothing, Security.Cryptography.DataProtectionScope.CurrentUser))
+            Catch ex As Exception
+                txtSismaEmail.Text = SismaShmura 'סיסמא שנשמרה קודם לכן כפי שהוקלדה
+            End Try
             SReader.Close()
         Catch ex As Exception
             txtSenderEmail.Text = ""

@@ -45,23 +45,29 @@ Public Class EmailTests
         Assert.Empty(Directory.GetFiles(mail))
     End Sub
 
+    ' The password is kept protected for this user, not as typed; a login kept as typed before is read.
     <Fact>
     Sub RememberMeWritesTheLoginThatTheNextOpeningFillsIn()
         ServeMail()
         NewDataFile()
-        ' Where the program puts it: the tests' base folder has no separator at its end.
-        Dim login = PostPromoter.App_Path() & "LogIn.txt"
+        Dim login = Path.Combine(PostPromoter.App_Path(), "LogIn.txt")
         File.Delete(login)
         UseEmailForm(Sub(form)
                          Fill(form, "a@x.example")
                          form.chkRememberMe.Checked = True
                          form.btnSend.PerformClick()
                      End Sub)
-        Assert.Equal({"dani", "secret"}, File.ReadAllLines(login))
+        Dim kept = File.ReadAllLines(login)
+        Assert.Equal(2, kept.Length)
+        Assert.Equal("dani", kept(0))
+        Assert.DoesNotContain("secret", kept(1))
 
-        PostPromoter.My.MyProject.Forms.frmEmail = Nothing
         Dim shown As String() = Nothing
-        UseEmailForm(Sub(form) shown = {form.txtSenderEmail.Text, form.txtSismaEmail.Text})
-        Assert.Equal({"dani", "secret"}, shown)
+        For Each keptAsTyped In {False, True}
+            If keptAsTyped Then File.WriteAllLines(login, {"dani", "secret"})
+            PostPromoter.My.MyProject.Forms.frmEmail = Nothing
+            UseEmailForm(Sub(form) shown = {form.txtSenderEmail.Text, form.txtSismaEmail.Text})
+            Assert.Equal({"dani", "secret"}, shown)
+        Next
     End Sub
 End Class
