@@ -12,17 +12,20 @@ Public Class frmSismaUpdate
         con.ConnectionString = DbProvider & DbSource
         txtNewSisma.Text = ""
         con.Open()
-        ds.Clear()
-        sql = "SELECT * FROM tblUser"
-        da = New OleDbDataAdapter(sql, con)
-        da.Fill(ds, "Sisma")
-        MaxRows = ds.Tables("Sisma").Rows.Count
-        If MaxRows < 1 Then
-            lblSismaCurrent.Text = "1234"
-        Else
-            lblSismaCurrent.Text = CStr(ds.Tables("Sisma").Rows(0)(5))
-        End If
-        con.Close()
+        Try
+            ds.Clear()
+            sql = "SELECT * FROM tblUser"
+            da = New OleDbDataAdapter(sql, con)
+            da.Fill(ds, "Sisma")
+            MaxRows = ds.Tables("Sisma").Rows.Count
+            If MaxRows < 1 Then
+                lblSismaCurrent.Text = "1234"
+            Else
+                lblSismaCurrent.Text = CStr(ds.Tables("Sisma").Rows(0)(5))
+            End If
+        Finally
+            con.Close()
+        End Try
     End Sub
 
     Private Sub btnSaveNewSisma_Click(sender As Object, e As EventArgs) Handles btnSaveNewSisma.Click
@@ -34,16 +37,19 @@ Public Class frmSismaUpdate
                 txtNewSisma.Text = ""
             Else
                 con.Open()
-                ds.Clear()
-                sql = "SELECT * FROM tblUser WHERE PasValid = ?"
-                da = New OleDbDataAdapter(sql, con)
-                da.SelectCommand.Parameters.AddWithValue("?", lblSismaCurrent.Text)
-                da.Fill(ds, "Idkun")
-                'saving:
-                Dim cb As New OleDb.OleDbCommandBuilder(da)
-                ds.Tables("Idkun").Rows(0)(5) = txtNewSisma.Text
-                da.Update(ds, "Idkun")
-                con.Close()
+                Try
+                    ds.Clear()
+                    sql = "SELECT * FROM tblUser WHERE PasValid = ?"
+                    da = New OleDbDataAdapter(sql, con)
+                    da.SelectCommand.Parameters.AddWithValue("?", lblSismaCurrent.Text)
+                    da.Fill(ds, "Idkun")
+                    'saving:
+                    Dim cb As New OleDb.OleDbCommandBuilder(da)
+                    ds.Tables("Idkun").Rows(0)(5) = txtNewSisma.Text
+                    da.Update(ds, "Idkun")
+                Finally
+                    con.Close()
+                End Try
                 MsgBox("שמירת הסיסמא החדשה בוצעה בהצלחה", MsgBoxStyle.OkOnly, "שמירה")
                 Me.Close()
             End If
