@@ -27,7 +27,7 @@ Public Class frmEmail
 
 #Region " Buttons "
     Private Sub btnBitul_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBitul.Click
-        MsgBox("לא בוצעה אף פעולה", 64 + 1048576, "ביטול")
+        MsgBox("לא בוצעה אף פעולה", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRtlReading, "ביטול")
         Me.Close()
     End Sub
 
@@ -71,7 +71,7 @@ Public Class frmEmail
             SmtpMail.Send(Message)
             Cursor.Current = Cursors.Default
             If chkRememberMe.Checked Then ShmorSisma()
-            MsgBox("ההודעה נשלחה בהצלחה", 64 + 524288 + 1048576, "שליחה בוצעה")
+            MsgBox("ההודעה נשלחה בהצלחה", MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "שליחה בוצעה")
             Me.Close()
         Catch ex As Exception
             Cursor.Current = Cursors.Default 'מחזיר מצב רגיל

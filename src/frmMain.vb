@@ -696,7 +696,7 @@ Public Class frmMain
             s += "האם ברצונך לבצע זאת כעת" + vbNewLine
             Dim answer As Integer = MsgBox(s, vbQuestion + vbYesNo + vbMsgBoxRight + vbMsgBoxRtlReading, "קובץ לא קיים")
             Select Case answer
-                Case 6
+                Case MsgBoxResult.Yes
                     Try
                         Me.Cursor = Cursors.WaitCursor
                         Dim Source As String = "https://www.remotehelp.example/showmypc.exe"
@@ -905,9 +905,9 @@ Public Class frmMain
         s += "האם לבצע שדרוג כעת?"
         Dim Pratim As Integer = MsgBox(s, vbQuestion + vbYesNo + vbMsgBoxRight + vbMsgBoxRtlReading, "שדרוג תוכנה")
         Select Case Pratim
-            Case 7
+            Case MsgBoxResult.No
                 Exit Sub
-            Case 6
+            Case MsgBoxResult.Yes
                 Try
                     Dim p As Process = Process.Start(App_Path() + "/" + "PostPromoterUpdate.exe")
                     Dim pro As Process = Process.GetCurrentProcess()
@@ -922,7 +922,7 @@ Public Class frmMain
                     s += "האם ברצונך לבצע זאת כעת" + vbNewLine
                     Dim answer As Integer = MsgBox(s, vbQuestion + vbYesNo + vbMsgBoxRight + vbMsgBoxRtlReading, "קובץ לא קיים")
                     Select Case answer
-                        Case 6
+                        Case MsgBoxResult.Yes
                             Me.Cursor = Cursors.WaitCursor
                             Dim Source As String = "https://postsoft.example/progrun/postpromoter/hebrew/download/PostPromoterUpdate.exe"
                             Dim Dest As String = App_Path() + "\" + "PostPromoterUpdate.exe"
