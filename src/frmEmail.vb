@@ -67,7 +67,7 @@ Public Class frmEmail
         Try
             SmtpMail.EnableSsl = True
             SmtpMail.Credentials = New System.Net.NetworkCredential(SenderEmail, txtSismaEmail.Text)
-            SmtpMail.Port = "587"
+            SmtpMail.Port = 587
             SmtpMail.Send(Message)
             Cursor.Current = Cursors.Default
             If chkRememberMe.Checked Then ShmorSisma()

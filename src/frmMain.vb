@@ -641,8 +641,7 @@ Public Class frmMain
     Private Sub dtgSubjects_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dtgSubjects.CellEnter
         If dtgSubjects.CurrentRow Is Nothing OrElse dtgSubjects.CurrentRow.IsNewRow Then Exit Sub
         Dim i As Integer = dtgSubjects.CurrentRow.Index
-        Dim ITrim As Integer = 0
-        SubjectIdUserChoose = dtgSubjects.Item(ITrim, i).Value.ToString
+        SubjectIdUserChoose = dtgSubjects.Item(0, i).Value
         HatzegHodaa()
     End Sub
 
@@ -854,8 +853,7 @@ Public Class frmMain
             btnShadregNow.Visible = True
             lblNoNeedUpdate.Visible = False
         End If
-        Dim Response As Boolean = ckedNewExist.Contains(Haracha)
-        If Response = True Then
+        If ckedNewExist.Contains(Haracha) Then
             IdkunNewAvailable = Nothing
         Else
             IdkunNewAvailable = "מנוי תוכנה, שלום" + vbNewLine
