@@ -81,13 +81,13 @@ Public Class frmEmail
         SmtpMail.Dispose()
     End Sub
     Private Sub ShmorSisma()
-        Dim FilePathnAme As String = Path.Combine(Variables.App_Path, "LogIn.txt")
-        If File.Exists(FilePathnAme) = False Then
-            Dim FS As FileStream = File.Create(FilePathnAme)
+        Dim FilePathName As String = Path.Combine(Variables.App_Path, "LogIn.txt")
+        If File.Exists(FilePathName) = False Then
+            Dim FS As FileStream = File.Create(FilePathName)
             FS.Dispose()
         End If
-        HagbelGishaLeKovetz(FilePathnAme)
-        Dim SWriter As New StreamWriter(FilePathnAme)
+        HagbelGishaLeKovetz(FilePathName)
+        Dim SWriter As New StreamWriter(FilePathName)
         Try
             SWriter.WriteLine(txtSenderEmail.Text)
             SWriter.WriteLine(Convert.ToBase64String(Security.Cryptography.ProtectedData.Protect(Encoding.UTF8.GetBytes(txtSismaEmail.Text), Nothing, Security.Cryptography.DataProtectionScope.CurrentUser)))
@@ -118,13 +118,13 @@ Public Class frmEmail
 #Region " Functions "
 
     Private Sub BdokEimSismaShmura()
-        Dim FilePathnAme As String = Path.Combine(Variables.App_Path, "LogIn.txt")
-        If File.Exists(FilePathnAme) = False Then
-            Dim FS As FileStream = File.Create(FilePathnAme)
+        Dim FilePathName As String = Path.Combine(Variables.App_Path, "LogIn.txt")
+        If File.Exists(FilePathName) = False Then
+            Dim FS As FileStream = File.Create(FilePathName)
             FS.Dispose()
         End If
-        HagbelGishaLeKovetz(FilePathnAme)
-        Dim SReader As New StreamReader(FilePathnAme)
+        HagbelGishaLeKovetz(FilePathName)
+        Dim SReader As New StreamReader(FilePathName)
         Try
             txtSenderEmail.Text = SReader.ReadLine
             Dim SismaShmura As String = SReader.ReadLine
@@ -139,12 +139,12 @@ Public Class frmEmail
             txtSismaEmail.Text = ""
         End Try
     End Sub
-    Private Sub HagbelGishaLeKovetz(ByVal FilePathnAme As String)
+    Private Sub HagbelGishaLeKovetz(ByVal FilePathName As String)
         Try
             Dim Security As New FileSecurity()
             Security.SetAccessRuleProtection(True, False)
             Security.AddAccessRule(New FileSystemAccessRule(WindowsIdentity.GetCurrent().User, FileSystemRights.FullControl, AccessControlType.Allow))
-            File.SetAccessControl(FilePathnAme, Security)
+            File.SetAccessControl(FilePathName, Security)
         Catch ex As Exception
 
         End Try

@@ -455,7 +455,7 @@ Public Class frmMain
         End If
     End Sub
 
-    Private Sub Nevigate()
+    Private Sub Navigate()
         txtMessageId.Text = dsM.Tables("Messages").Rows(incDecM)(0)
         txtSubject.Text = dsM.Tables("Messages").Rows(incDecM)(1)
         txtMessageBody.Text = dsM.Tables("Messages").Rows(incDecM)(2)
@@ -901,8 +901,8 @@ Public Class frmMain
         s += vbNewLine
         s += vbNewLine
         s += "האם לבצע שדרוג כעת?"
-        Dim Pratim As Integer = MsgBox(s, vbQuestion + vbYesNo + vbMsgBoxRight + vbMsgBoxRtlReading, "שדרוג תוכנה")
-        Select Case Pratim
+        Dim UpgradeAnswer As Integer = MsgBox(s, vbQuestion + vbYesNo + vbMsgBoxRight + vbMsgBoxRtlReading, "שדרוג תוכנה")
+        Select Case UpgradeAnswer
             Case MsgBoxResult.No
                 Exit Sub
             Case MsgBoxResult.Yes
