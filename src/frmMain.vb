@@ -907,7 +907,7 @@ Public Class frmMain
                 Exit Sub
             Case MsgBoxResult.Yes
                 Try
-                    Dim p As Process = Process.Start(App_Path() + "/" + "PostPromoterUpdate.exe")
+                    Process.Start(App_Path() + "/" + "PostPromoterUpdate.exe")
                     Dim pro As Process = Process.GetCurrentProcess()
                     pro.Kill()
                 Catch ex As Exception
